@@ -1,0 +1,57 @@
+Partial Class Home
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents TaskButtonUpravit As ComponentFactory.Krypton.Toolkit.KryptonTaskDialogCommand
+    Friend WithEvents TaskButtonVytvořit As ComponentFactory.Krypton.Toolkit.KryptonTaskDialogCommand
+    Friend WithEvents KryptonButton4 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton5 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents btnKopírovatGenerovat As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton6 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents panPassOdemknutí As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents ButtonSpecHeaderGroup4 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents ButtonSpecHeaderGroup9 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents tbPassOdemknutí As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents HbtnZrušitUpravy As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents HbtnZměnaHeslaZrušit As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents panVytvořeníHesla As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents ButtonSpecHeaderGroup10 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents hbtnNovéHeslo As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents KryptonLabel6 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents tbNewPassFile As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents KryptonLabel10 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents tbNewPass2File As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents panDalšíFunkce As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents timNašeptávání As System.Windows.Forms.Timer
+    Friend WithEvents KryptonButton8 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents gbOnlineAktivace As ComponentFactory.Krypton.Toolkit.KryptonGroupBox
+    Friend WithEvents KryptonButton9 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents lblNašeptČasy As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblNašepMasko As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonGroupBox1 As ComponentFactory.Krypton.Toolkit.KryptonGroupBox
+    Friend WithEvents KryptonButton10 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton11 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonLabel11 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonButton12 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton13 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents cbKategorieFilter As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents KryptonButton14 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton16 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton15 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton7 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonLabel12 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents timMyGoldUkázka As System.Windows.Forms.Timer
+    Friend WithEvents myGoldKontextMenu As ComponentFactory.Krypton.Toolkit.KryptonContextMenu
+    Friend WithEvents KryptonContextMenuHeading1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading
+    Friend WithEvents KryptonContextMenuItems2 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+    Friend WithEvents KryptonContextMenuItems4 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+    Friend WithEvents KryptonContextMenuItem1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents cmiNašeptávání As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents cmiZálohování As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents cmiExportAImport As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents cmiGenerátorHesel As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents KryptonContextMenuItem9 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents KryptonContextMenuHeading2 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading
+    Friend WithEvents cmiZměnitHlHeslo As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents KryptonContextMenuSeparator1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuSeparator
+    Friend WithEvents KryptonContextMenuItems5 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+End Class
