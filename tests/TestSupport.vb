@@ -1,0 +1,92 @@
+Imports System.Reflection
+Imports System.Threading
+Imports Gold__PassCage_2
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Shared by the tests: one thread owns the program's forms (My.Forms keeps a set per thread),
+''' modal boxes are answered from the test, and handlers are called as the program joins them.
+''' </summary>
+Public Module TestSupport
+    Private ReadOnly work As New Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly uiThread As Thread = StartUiThread()
+    Private answers As New Queue(Of String)
+    Private answerTimer As Timer
+    ''' <summary>The texts of the modal boxes answered since the last Answer call.</summary>
+    Public ReadOnly Shown As New List(Of String)
+
+    Private Function StartUiThread() As Thread
+        Dim t As New Thread(Sub()
+                                For Each job In work.GetConsumingEnumerable()
+                                    job()
+                                Next
+                            End Sub) With {.IsBackground = True}
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        Return t
+    End Function
+
+    ''' <summary>Runs a test body on the forms' thread; fails instead of hanging after a minute.</summary>
+    Public Sub OnUi(body As Action)
+        Dim failure As Exception = Nothing
+        Dim done As New ManualResetEventSlim
+        work.Add(Sub()
+                     Try
+                         body()
+                         Application.DoEvents()
+                     Catch ex As Exception
+                         failure = ex
+                     End Try
+                     done.Set()
+                 End Sub)
+        If Not done.Wait(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("test body did not finish")
+        If failure IsNot Nothing Then ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next modal windows in turn: "=text" types into the window's first text box,
+    ''' any other entry clicks the button with that text.
+    ''' </summary>
+    Public Sub Answer(ParamArray steps As String())
+        answers = New Queue(Of String)(steps)
+        Shown.Clear()
+        If answerTimer IsNot Nothing Then answerTimer.Dispose()
+        answerTimer = New Timer With {.Interval = 50}
+        AddHandler answerTimer.Tick, AddressOf AnswerTick
+        answerTimer.Start()
+    End Sub
+
+    Private Sub AnswerTick(sender As Object, e As EventArgs)
+        If answers.Count = 0 Then Exit Sub
+        For Each f As Form In Application.OpenForms
+            If Not f.Modal Then Continue For
+            Dim all = Descendants(f)
+            If answers.Peek.StartsWith("=") Then
+                all.OfType(Of TextBox)().First().Text = answers.Dequeue().Substring(1)
+                Exit Sub
+            End If
+            Dim button = all.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = answers.Peek)
+            If button Is Nothing Then Continue For
+            answers.Dequeue()
+            Shown.Add(String.Join(" ", all.OfType(Of Label)().Select(Function(l) l.Text)))
+            button.PerformClick()
+            Exit Sub
+        Next
+    End Sub
+
+    Private Function Descendants(parent As Control) As List(Of Control)
+        Dim all As New List(Of Control)
+        For Each c As Control In parent.Controls
+            all.Add(c)
+            all.AddRange(Descendants(c))
+        Next
+        Return all
+    End Function
+
+    ''' <summary>Calls a handler of the form, private or not, with empty arguments.</summary>
+    Public Sub Invoke(target As Object, handler As String, Optional e As EventArgs = Nothing)
+        target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(target, {Nothing, If(e, EventArgs.Empty)})
+    End Sub
+
+End Module
