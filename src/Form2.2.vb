@@ -163,7 +163,7 @@ Partial Public Class form2
     End Sub
     Sub AutoScrollBar()
         'výška klienta
-        Dim intClistHeight As Integer = bgSlot1.Height + bgSlot2.Height + bgSlot3.Height + bgSlot4.Height + bgSlot6.Height + bgSlot7.Height + bgSlot8.Height
+        Dim intClistHeight As Integer = bgSlot1.Height + bgSlot2.Height + bgSlot3.Height + bgSlot4.Height + bgSlot5.Height + bgSlot6.Height + bgSlot7.Height + bgSlot8.Height
         ' With a 50 px margin, the form grows to its maximum and scrolls once the groups no longer
         ' fit.
         If intClistHeight > Me.Size.Height - 50 Then

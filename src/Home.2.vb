@@ -1,7 +1,7 @@
 Partial Public Class Home
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-    Private Sub Home_Activated(sender As Object, e As EventArgs)
+    Private Sub Home_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
 
         If HbtnChráněnýRežim.Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Unchecked And obnovaZMinimalizace = True Then
 
@@ -22,7 +22,7 @@ Partial Public Class Home
 
     End Sub
 
-    Private Sub Form1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         ' Both "Application.Exit" and "Close" skip all closing work: no file removal, no ini
         ' writes and no backup.
@@ -44,7 +44,7 @@ Partial Public Class Home
 
                 ' Any exception, such as the file being absent, is swallowed so it cannot stop the
                 ' close.
-                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\pass.dll", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\pass.dll")
 
             Catch ex As Exception
 

@@ -12,7 +12,7 @@ Partial Public Class Home
     Friend WithEvents raldaTroMenuPanel As ComponentFactory.Krypton.Toolkit.KryptonGroup
     Private WithEvents raldaTroMenuButton As Global.ComponentFactory.Krypton.Toolkit.ButtonSpecAny
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'umístnění
         Me.Location = New Point(ini.ReadInteger("General", "LocX", 150), ini.ReadInteger("General", "LocY", 150))
         'pojistka proti neviditelnosti okna..
@@ -22,7 +22,7 @@ Partial Public Class Home
             Me.Location = New Point(0, 0)
         End If
         'resetování zavření grop
-        raldaTroMenuPanel.Size = New Size(202, 0)
+        myGoldMenuPanel.Size = New Size(202, 0)
         'naplnění velikostí formulaře
         Me.Size = New Drawing.Size(ini.ReadInteger("General", "SizX", Me.Size.Width), ini.ReadInteger("General", "SizY", Me.Size.Height))
         'trans
@@ -86,7 +86,7 @@ Partial Public Class Home
         LoadIconsRychléhoVýběru()
     End Sub
 
-    Private Sub Form1_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         'vyváření měsíční složky
         Try
             ' Creating and deleting a folder in the program directory tests write access there. If
@@ -116,6 +116,7 @@ Partial Public Class Home
         ' The update and activation checks run off the UI thread. Their results are applied in
         ' RunWorkerCompleted.
         bgwAktualizaceAktivac.RunWorkerAsync()
+        If TaskbarManager.IsPlatformSupported Then zápsiJumplistu()
         tbHesloProVstup.Focus()
         ' GetFiles throws if the Backup folder does not exist.
         lblPočetZáloh.Text = My.Computer.FileSystem.GetFiles(My.Application.Info.DirectoryPath & "\" & My.User.Name & "\Backup\").Count
@@ -134,7 +135,12 @@ Partial Public Class Home
 
     End Sub
 
-    Private Sub raldaTroHeadMenu_Click(sender As Object, e As EventArgs) Handles raldaTroMenuButton.Click
+    Private Sub myGoldHeadMenu_Click(sender As Object, e As EventArgs) Handles myGoldMenuButton.Click
+        If myGoldMenuButton.Checked = ButtonCheckState.Checked Then
+            myGoldMenuPanel.Size = New Size(202, 0)
+        Else
+            myGoldMenuPanel.Size = New Size(202, 203)
+        End If
     End Sub
 
     Public Sub KontrolaAktualizace()
@@ -281,8 +287,8 @@ Partial Public Class Home
 
     Private Sub KryptonButton1_Click(sender As Object, e As EventArgs) Handles KryptonButton1.Click
         InternCommand = "Možnosti okna"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
         ProgramForm.ShowDialog()
     End Sub
 
@@ -390,13 +396,13 @@ Partial Public Class Home
 
     Private Sub KryptonButton2_Click_2(sender As Object, e As EventArgs) Handles KryptonButton2.Click
         InternCommand = "O programu"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
         ProgramForm.ShowDialog()
     End Sub
 
     Private Sub KryptonButton3_Click(sender As Object, e As EventArgs)
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
         form2.ShowDialog()
     End Sub
 

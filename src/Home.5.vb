@@ -396,8 +396,8 @@ Partial Public Class Home
 
     Private Sub KryptonButton13_Click(sender As Object, e As System.EventArgs) Handles KryptonButton13.Click
         InternCommand = "Ex\Im-port"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
         Form2.ShowDialog()
     End Sub
 
@@ -408,8 +408,8 @@ Partial Public Class Home
 
     Private Sub KryptonButton14_Click(sender As Object, e As System.EventArgs) Handles KryptonButton14.Click
         InternCommand = "PassGen"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
         Form2.ShowDialog()
     End Sub
 
@@ -504,15 +504,15 @@ Partial Public Class Home
 
     Private Sub KryptonButton15_Click(sender As Object, e As EventArgs) Handles KryptonButton15.Click
         InternCommand = "BackUp"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
         Form2.ShowDialog()
     End Sub
 
     Private Sub KryptonButton16_Click(sender As Object, e As EventArgs) Handles KryptonButton16.Click
         InternCommand = "Našeptávání"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
 
         Form2.ShowDialog()
     End Sub
@@ -528,43 +528,43 @@ Partial Public Class Home
 
     Private Sub cmiAktivace_Click(sender As Object, e As EventArgs) Handles cmiAktivace.Click
         InternCommand = "Aktivace"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
         ProgramForm.ShowDialog()
     End Sub
 
     Private Sub cmiNašeptávání_Click(sender As Object, e As EventArgs) Handles cmiNašeptávání.Click
         InternCommand = "Našeptávání"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
         Form2.ShowDialog()
     End Sub
 
     Private Sub cmiZálohování_Click(sender As Object, e As EventArgs) Handles cmiZálohování.Click
         InternCommand = "BackUp"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
         Form2.ShowDialog()
     End Sub
 
     Private Sub cmiGenerátorHesel_Click(sender As Object, e As EventArgs) Handles cmiGenerátorHesel.Click
         InternCommand = "PassGen"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
         Form2.ShowDialog()
 
     End Sub
 
     Private Sub cmiExportAImport_Click(sender As Object, e As EventArgs) Handles cmiExportAImport.Click
         InternCommand = "Ex\Im-port"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
         Form2.ShowDialog()
     End Sub
 
     Private Sub cmiZměnitHlHeslo_Click(sender As Object, e As EventArgs) Handles cmiZměnitHlHeslo.Click
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
 
         ZměnaZobrazení(False)
         panZměnaHesla.Visible = True
@@ -572,16 +572,16 @@ Partial Public Class Home
 
     Private Sub cmiMožnostiOkna_Click(sender As Object, e As EventArgs) Handles cmiMožnostiOkna.Click
         InternCommand = "Možnosti okna"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
         ProgramForm.ShowDialog()
 
     End Sub
 
     Private Sub cmiOProgramu_Click(sender As Object, e As EventArgs) Handles cmiOProgramu.Click
         InternCommand = "O programu"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
 
         ProgramForm.ShowDialog()
     End Sub
@@ -592,22 +592,22 @@ Partial Public Class Home
 
     Private Sub cmiAktualizace_Click(sender As Object, e As EventArgs) Handles cmiAktualizace.Click
         InternCommand = "Aktualizace"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        myGoldHeadMenu_Click(Nothing, Nothing)
         ProgramForm.ShowDialog()
     End Sub
 
-    Private Sub raldaTroKontextMenu_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles raldaTroKontextMenu.Opening
+    Private Sub myGoldKontextMenu_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles myGoldKontextMenu.Opening
         ' The menu is refused while the record view is hidden. During "1stRun" it is refused
         ' without a message.
         If PanZobrazeníZáznamu.Visible = False Then
             If Not InternCommand = "1stRun" Then
                 KryptonMessageBox.Show("V tuto chvíli nelze použít nabídku.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
-            raldaTroKontextMenu.Enabled = False
+            myGoldKontextMenu.Enabled = False
             Exit Sub
         End If
-        raldaTroKontextMenu.Enabled = True
+        myGoldKontextMenu.Enabled = True
     End Sub
 
     Private Sub KryptonHeaderGroup1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)

@@ -137,30 +137,30 @@ Partial Public Class Home
     Private Sub KryptonContextMenuItem2_Click(sender As Object, e As EventArgs) Handles KryptonContextMenuItem2.Click
         ' InternCommand is set before the calls below so they see this value.
         InternCommand = "Výpis"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        Call raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        Call myGoldHeadMenu_Click(Nothing, Nothing)
 
         form2.ShowDialog()
     End Sub
 
     Private Sub KryptonButton3_Click_2(sender As Object, e As EventArgs) Handles KryptonButton3.Click
         InternCommand = "PassGen"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        Call raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        Call myGoldHeadMenu_Click(Nothing, Nothing)
         form2.ShowDialog()
     End Sub
 
     Private Sub KryptonButton17_Click(sender As Object, e As EventArgs) Handles KryptonButton17.Click
         InternCommand = "Výpis"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        Call raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        Call myGoldHeadMenu_Click(Nothing, Nothing)
         form2.ShowDialog()
     End Sub
 
     Private Sub KryptonButton18_Click(sender As Object, e As EventArgs) Handles KryptonButton18.Click
         InternCommand = "Ex\Im-port"
-        raldaTroMenuButton.Checked = ButtonCheckState.Checked
-        Call raldaTroHeadMenu_Click(Nothing, Nothing)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
+        Call myGoldHeadMenu_Click(Nothing, Nothing)
         form2.ShowDialog()
     End Sub
 

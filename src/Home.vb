@@ -85,12 +85,12 @@ Partial Public Class Home
     Friend WithEvents KryptonContextMenuItem4 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
 
     ''' <summary>
-    ''' These fields start as Nothing, False or 0 until assigned. Code that reads a String or object
-    ''' field here has to allow for Nothing.
+    ''' Fields without an initializer start as Nothing, False or 0 until assigned. Code that reads
+    ''' such a String or object field has to allow for Nothing.
     ''' </summary>
-    Public apppath As String
-    Public ini As IniReader
-    Public pcverze As String
+    Public apppath As String = My.Application.Info.DirectoryPath & "\"
+    Public ini As New IniReader(My.Application.Info.DirectoryPath & "\set.ini")
+    Public pcverze As String = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor
     Public actPointPage As String
     Public oznaceniprogramu As String
     Public netverze As String
@@ -117,20 +117,19 @@ Partial Public Class Home
     ''' set.
     ''' </summary>
     Public neaktivovanéZdržení As Integer
-    Dim inipass As IniReader
+    Dim inipass As New IniReader(My.Application.Info.DirectoryPath & "\pass.dll")
     ''' <summary>
     ''' An Integer field starts at 0 until set.
     ''' </summary>
     Dim našeptávacíHodnota As Integer
     ''' <summary>
-    ''' The array is Nothing until assigned. Reading its Length or an element before then throws
-    ''' NullReferenceException.
+    ''' Item 0 holds the user name and item 1 the password of the running whisper.
     ''' </summary>
-    Dim NotifyJmenoAHeslo() As String
+    Dim NotifyJmenoAHeslo(1) As String
     ''' <summary>
     ''' Starts as False until set.
     ''' </summary>
     Dim obnovaZMinimalizace As Boolean
-    Public CestaKHeslům As String
+    Public CestaKHeslům As String = ini.ReadString("DataPath", My.User.Name, My.Application.Info.DirectoryPath & "\" & My.User.Name) & "\passfile.gpc"
 
 End Class

@@ -12,7 +12,7 @@ Public Module TestSupport
     Private ReadOnly work As New Concurrent.BlockingCollection(Of Action)
     Private ReadOnly uiThread As Thread = StartUiThread()
     Private answers As New Queue(Of String)
-    Private answerTimer As Timer
+    Private answerTimer As Windows.Forms.Timer
     ''' <summary>The texts of the modal boxes answered since the last Answer call.</summary>
     Public ReadOnly Shown As New List(Of String)
 
@@ -41,7 +41,7 @@ Public Module TestSupport
                      done.Set()
                  End Sub)
         If Not done.Wait(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("test body did not finish")
-        If failure IsNot Nothing Then ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
     ''' <summary>
@@ -52,7 +52,7 @@ Public Module TestSupport
         answers = New Queue(Of String)(steps)
         Shown.Clear()
         If answerTimer IsNot Nothing Then answerTimer.Dispose()
-        answerTimer = New Timer With {.Interval = 50}
+        answerTimer = New Windows.Forms.Timer With {.Interval = 50}
         AddHandler answerTimer.Tick, AddressOf AnswerTick
         answerTimer.Start()
     End Sub
