@@ -772,6 +772,7 @@ Partial Class form2
         Me.rtbBox.Location = New System.Drawing.Point(5, 75)
         Me.rtbBox.Name = "rtbBox"
         Me.rtbBox.Size = New System.Drawing.Size(408, 225)
+        Me.rtbBox.WordWrap = False
         '
         'bgSlot7
         '
