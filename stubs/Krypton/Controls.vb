@@ -291,6 +291,17 @@ Namespace ComponentFactory.Krypton.Toolkit
 
     Public Class KryptonTrackBar
         Inherits TrackBar
+
+        ''' <summary>Raising the minimum raises the value with it, as Windows does.</summary>
+        Public Shadows Property Minimum As Integer
+            Get
+                Return MyBase.Minimum
+            End Get
+            Set(value As Integer)
+                MyBase.Minimum = value
+                If Me.Value < value Then Me.Value = value
+            End Set
+        End Property
     End Class
 
     Public Class KryptonDomainUpDown
