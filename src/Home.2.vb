@@ -73,14 +73,13 @@ Partial Public Class Home
             End If
 
 
-            ' The mapping is inverted: Unchecked is saved as SCRmode = True and Checked as False.
             If HbtnChráněnýRežim.Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Unchecked Then
 
-                ini.Write("General", "SCRmode", True)
+                ini.Write("General", "SCRmode", False)
 
             Else
 
-                ini.Write("General", "SCRmode", False)
+                ini.Write("General", "SCRmode", True)
 
             End If
 

@@ -1,6 +1,8 @@
+Imports System.IO
 Imports System.Reflection
 Imports System.Threading
 Imports Gold__PassCage_2
+Imports Ionic.Zip
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -46,7 +48,7 @@ Public Module TestSupport
 
     ''' <summary>
     ''' Answers the next modal windows in turn: "=text" types into the window's first text box,
-    ''' any other entry clicks the button with that text.
+    ''' "×" closes the window, any other entry clicks the button with that text.
     ''' </summary>
     Public Sub Answer(ParamArray steps As String())
         answers = New Queue(Of String)(steps)
@@ -62,6 +64,11 @@ Public Module TestSupport
         For Each f As Form In Application.OpenForms
             If Not f.Modal Then Continue For
             Dim all = Descendants(f)
+            If answers.Peek = "×" Then
+                answers.Dequeue()
+                f.Close()
+                Exit Sub
+            End If
             If answers.Peek.StartsWith("=") Then
                 all.OfType(Of TextBox)().First().Text = answers.Dequeue().Substring(1)
                 Exit Sub
@@ -88,5 +95,66 @@ Public Module TestSupport
     Public Sub Invoke(target As Object, handler As String, Optional e As EventArgs = Nothing)
         target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(target, {Nothing, If(e, EventArgs.Empty)})
     End Sub
+
+    ''' <summary>
+    ''' Starts the program anew: the old windows are disposed; set.ini, pass.dll and the default data
+    ''' folder leave the program's folder; předStartem may lay down files; then Home is made and shown
+    ''' as the program shows it, and returned once the start's background check has finished and,
+    ''' with doběhnout, its unactivated countdown has run out through Home's own timer handler.
+    ''' </summary>
+    Public Function NovýHome(Optional předStartem As Action(Of Home) = Nothing, Optional doběhnout As Boolean = True) As Home
+        Dim okna = Gold__PassCage_2.My.MyProject.Forms
+        Dim složka = okna.Home.apppath
+        okna.Home.InternCommand = "Close"
+        okna.Home = Nothing
+        okna.form2 = Nothing
+        okna.ProgramForm = Nothing
+        File.Delete(složka & "set.ini")
+        File.Delete(složka & "pass.dll")
+        Dim home = okna.Home
+        If Directory.Exists(DatováSložka(home)) Then Directory.Delete(DatováSložka(home), True)
+        If předStartem IsNot Nothing Then předStartem(home)
+        home.Show()
+        Dim konec = Now.AddSeconds(30)
+        Do
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop While home.bgwAktualizaceAktivac.IsBusy And Now < konec
+        Application.DoEvents()
+        While doběhnout And home.timNeaktivováno.Enabled
+            Invoke(home, "timNeaktivováno_Tick")
+        End While
+        Return home
+    End Function
+
+    ''' <summary>The data folder that holds passfile.gpc: Home's CestaKHeslům without the file name.</summary>
+    Public Function DatováSložka(home As Home) As String
+        Return home.CestaKHeslům.Substring(0, home.CestaKHeslům.LastIndexOf("\"))
+    End Function
+
+    ''' <summary>
+    ''' Lays down a password file as the program makes one: pass.dll with the _crt section and the given
+    ''' records (INI text) put into an AES archive at Home's CestaKHeslům; pass.dll is removed again,
+    ''' as after a close. The Backup folder beside it is made too.
+    ''' </summary>
+    Public Sub SouborHesel(home As Home, heslo As String, záznamy As String)
+        Directory.CreateDirectory(DatováSložka(home) & "\Backup")
+        File.WriteAllText(home.apppath & "pass.dll", "[_crt]" & vbCrLf & "Section=no7" & vbCrLf & záznamy)
+        Using zip As New ZipFile
+            zip.Password = heslo
+            zip.Encryption = EncryptionAlgorithm.WinZipAes128
+            zip.AddFile(home.apppath & "pass.dll", "")
+            zip.Save(home.CestaKHeslům)
+        End Using
+        File.Delete(home.apppath & "pass.dll")
+    End Sub
+
+    ''' <summary>A new start with a password file of these records, unlocked with the master password.</summary>
+    Public Function OdemčenýHome(heslo As String, záznamy As String) As Home
+        Dim home = NovýHome(Sub(h) SouborHesel(h, heslo, záznamy))
+        home.tbHesloProVstup.Text = heslo
+        Invoke(home, "ButtonSpecHeaderGroup4_Click")
+        Return home
+    End Function
 
 End Module
