@@ -23,6 +23,22 @@ Partial Class Home
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Me.KryptonManager1 = New ComponentFactory.Krypton.Toolkit.KryptonManager()
+        Me.ButtonSpecHeaderGroup1 = New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup()
+        Me.ButtonSpecHeaderGroup2 = New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup()
+        Me.ButtonSpecHeaderGroup3 = New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup()
+        Me.ButtonSpecHeaderGroup4 = New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup()
+        Me.ButtonSpecHeaderGroup5 = New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup()
+        Me.ButtonSpecHeaderGroup7 = New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup()
+        Me.ButtonSpecHeaderGroup10 = New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup()
+        Me.KryptonContextMenuItems1 = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems()
+        Me.KryptonContextMenuItems5 = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems()
+        Me.KryptonContextMenuItem1 = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem()
+        Me.KryptonContextMenuItem9 = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem()
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
+        Me.PageSetupDialog1 = New System.Windows.Forms.PageSetupDialog()
+        Me.PrintDialog1 = New System.Windows.Forms.PrintDialog()
+        Me.PrintPreviewDialog1 = New System.Windows.Forms.PrintPreviewDialog()
         Me.myGoldMenuButton = New ComponentFactory.Krypton.Toolkit.ButtonSpecAny()
         Me.ButtonSpecAny1 = New ComponentFactory.Krypton.Toolkit.ButtonSpecAny()
         Me.HbtnChráněnýRežim = New ComponentFactory.Krypton.Toolkit.ButtonSpecAny()
@@ -287,7 +303,7 @@ Partial Class Home
         '
         'panHesloVstup
         '
-        Me.panHesloVstup.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.hbtnPassIncoming})
+        Me.panHesloVstup.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.hbtnPassIncoming, Me.ButtonSpecHeaderGroup3})
         Me.panHesloVstup.Name = "panHesloVstup"
         Me.panHesloVstup.Panel.Controls.Add(Me.tbHesloProVstup)
         Me.panHesloVstup.Size = New System.Drawing.Size(320, 80)
@@ -307,7 +323,7 @@ Partial Class Home
         '
         'panHesloProUložení
         '
-        Me.panHesloProUložení.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.ButtonSpecHeaderGroup8})
+        Me.panHesloProUložení.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.ButtonSpecHeaderGroup8, Me.ButtonSpecHeaderGroup7})
         Me.panHesloProUložení.Name = "panHesloProUložení"
         Me.panHesloProUložení.Panel.Controls.Add(Me.tbPassSave)
         Me.panHesloProUložení.Size = New System.Drawing.Size(320, 80)
@@ -327,7 +343,7 @@ Partial Class Home
         '
         'panZměnaHesla
         '
-        Me.panZměnaHesla.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.ButtonSpecHeaderGroup6, Me.HbtnZměnaHeslaZrušit})
+        Me.panZměnaHesla.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.ButtonSpecHeaderGroup6, Me.HbtnZměnaHeslaZrušit, Me.ButtonSpecHeaderGroup5})
         Me.panZměnaHesla.Name = "panZměnaHesla"
         Me.panZměnaHesla.Panel.Controls.Add(Me.KryptonLabel7)
         Me.panZměnaHesla.Panel.Controls.Add(Me.tbOldPass)
@@ -388,7 +404,7 @@ Partial Class Home
         '
         'panPassOdemknutí
         '
-        Me.panPassOdemknutí.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.ButtonSpecHeaderGroup9})
+        Me.panPassOdemknutí.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.ButtonSpecHeaderGroup9, Me.ButtonSpecHeaderGroup4})
         Me.panPassOdemknutí.Name = "panPassOdemknutí"
         Me.panPassOdemknutí.Panel.Controls.Add(Me.tbPassOdemknutí)
         Me.panPassOdemknutí.Size = New System.Drawing.Size(320, 80)
@@ -408,7 +424,7 @@ Partial Class Home
         '
         'panVytvořeníHesla
         '
-        Me.panVytvořeníHesla.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.hbtnNovéHeslo})
+        Me.panVytvořeníHesla.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.hbtnNovéHeslo, Me.ButtonSpecHeaderGroup10})
         Me.panVytvořeníHesla.Name = "panVytvořeníHesla"
         Me.panVytvořeníHesla.Panel.Controls.Add(Me.KryptonLabel6)
         Me.panVytvořeníHesla.Panel.Controls.Add(Me.tbNewPassFile)
@@ -450,7 +466,7 @@ Partial Class Home
         '
         'PanZobrazeníZáznamu
         '
-        Me.PanZobrazeníZáznamu.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.HbtnUpravitVytvořit, Me.hbtnUložit, Me.HbtnZrušitUpravy, Me.HbtnSmazat, Me.HbtnMaskovat})
+        Me.PanZobrazeníZáznamu.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.HbtnUpravitVytvořit, Me.hbtnUložit, Me.HbtnZrušitUpravy, Me.HbtnSmazat, Me.HbtnMaskovat, Me.ButtonSpecHeaderGroup1})
         Me.PanZobrazeníZáznamu.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanZobrazeníZáznamu.Name = "PanZobrazeníZáznamu"
         Me.PanZobrazeníZáznamu.Panel.Controls.Add(Me.KryptonLabel1)
@@ -789,6 +805,7 @@ Partial Class Home
         '
         Me.panSeznamZáznamů.Dock = System.Windows.Forms.DockStyle.Left
         Me.panSeznamZáznamů.Name = "panSeznamZáznamů"
+        Me.panSeznamZáznamů.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.ButtonSpecHeaderGroup2})
         Me.panSeznamZáznamů.Panel.Controls.Add(Me.lbZáznamy)
         Me.panSeznamZáznamů.Panel.Controls.Add(Me.cbKategorieFilter)
         Me.panSeznamZáznamů.Panel.Controls.Add(Me.chbRV01)
@@ -1023,6 +1040,22 @@ Partial Class Home
         'cmiZavřítProgram
         '
         Me.cmiZavřítProgram.Text = "Zavřít program"
+        '
+        'ButtonSpecHeaderGroup1, 2, 3, 4, 5, 7, 10: header buttons without a role, hidden
+        '
+        Me.ButtonSpecHeaderGroup1.Visible = False
+        Me.ButtonSpecHeaderGroup2.Visible = False
+        Me.ButtonSpecHeaderGroup3.Visible = False
+        Me.ButtonSpecHeaderGroup4.Visible = False
+        Me.ButtonSpecHeaderGroup5.Visible = False
+        Me.ButtonSpecHeaderGroup7.Visible = False
+        Me.ButtonSpecHeaderGroup10.Visible = False
+        '
+        'PageSetupDialog1, PrintDialog1, PrintPreviewDialog1
+        '
+        Me.PageSetupDialog1.Document = Me.PrintDocument1
+        Me.PrintDialog1.Document = Me.PrintDocument1
+        Me.PrintPreviewDialog1.Document = Me.PrintDocument1
         '
         'Home
         '
