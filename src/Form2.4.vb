@@ -233,6 +233,7 @@ Partial Public Class form2
             PageSetupDialog1.PageSettings.Margins.Right = ini.ReadInteger("PrintSet", "R", 20) / 2.666
             PageSetupDialog1.PageSettings.Margins.Top = ini.ReadInteger("PrintSet", "T", 20) / 2.666
             PageSetupDialog1.PageSettings.Margins.Bottom = ini.ReadInteger("PrintSet", "B", 20) / 2.666
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController ' Mono's preview leaves its own controller behind
             PrintPreviewDialog1.ShowDialog()
         Catch ex As Exception
             KryptonMessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -247,6 +248,7 @@ Partial Public Class form2
             PageSetupDialog1.PageSettings.Margins.Right = ini.ReadInteger("PrintSet", "R", 20) / 2.666
             PageSetupDialog1.PageSettings.Margins.Top = ini.ReadInteger("PrintSet", "T", 20) / 2.666
             PageSetupDialog1.PageSettings.Margins.Bottom = ini.ReadInteger("PrintSet", "B", 20) / 2.666
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController ' Mono's preview leaves its own controller behind
             If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 PrintDocument1.Print()
             End If
