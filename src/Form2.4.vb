@@ -25,8 +25,8 @@ Partial Public Class form2
             Next
 
             ' Rows beginning with " > " are placed directly on the new line. Any other row gets an
-            ' extra blank line before it. Substring(0, 3) needs at least three characters.
-            If Home.lbZáznamy.Items(i).ToString.Substring(0, 3) = " > " Then
+            ' extra blank line before it.
+            If Home.lbZáznamy.Items(i).ToString.StartsWith(" > ") Then
                 line = line + str + inipass.ReadString(Home.lbZáznamy.Items(i).ToString.Replace(" > ", ""), "Username", " ")
             Else
                 line = line + vbCrLf + str + inipass.ReadString(Home.lbZáznamy.Items(i).ToString.Replace(" > ", ""), "Username", " ")

@@ -24,9 +24,15 @@ Partial Public Class Home
 
     Private Sub Form1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        ' Both "Application.Exit" and "Close" skip all closing work: no file removal, no ini
-        ' writes and no backup.
-        If InternCommand = "Application.Exit" Then GoTo konec
+        ' "Close" skips all closing work; "Application.Exit" skips the ini writes and the backup,
+        ' but still removes the unlocked records.
+        If InternCommand = "Application.Exit" Then
+            Try
+                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\pass.dll")
+            Catch ex As Exception
+            End Try
+            GoTo konec
+        End If
         If InternCommand = "Close" Then Exit Sub
 
 

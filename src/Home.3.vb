@@ -118,7 +118,8 @@ Partial Public Class Home
         bgwAktualizaceAktivac.RunWorkerAsync()
         If TaskbarManager.IsPlatformSupported Then zápsiJumplistu()
         tbHesloProVstup.Focus()
-        ' GetFiles throws if the Backup folder does not exist.
+        ' GetFiles throws if the Backup folder does not exist, so it is made first.
+        My.Computer.FileSystem.CreateDirectory(My.Application.Info.DirectoryPath & "\" & My.User.Name & "\Backup")
         lblPočetZáloh.Text = My.Computer.FileSystem.GetFiles(My.Application.Info.DirectoryPath & "\" & My.User.Name & "\Backup\").Count
         ' The label text is converted to a number for the comparison. More than 50 backups turns
         ' the count red and offers deletion.

@@ -105,7 +105,7 @@ Partial Public Class Home
             item = ""
             item = lbZáznamy.Items.Item(lbZáznamy.SelectedIndex)
 
-            If item.Substring(0, 3) <> " > " Then
+            If Not item.StartsWith(" > ") Then
                 Try
                     lbZáznamy.SelectedIndex = lbZáznamy.SelectedIndex + 1
                 Catch ex As Exception

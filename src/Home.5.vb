@@ -262,8 +262,9 @@ Partial Public Class Home
     Private Sub timNašeptávání_Tick(sender As Object, e As System.EventArgs) Handles timNašeptávání.Tick
 
         ' This check reads the live text boxes, while the clipboard steps use the copies stored in
-        ' NotifyJmenoAHeslo when the sequence started.
-        If Not tbUsername.Text = "" And Not tbPassword.Text = "" Then
+        ' NotifyJmenoAHeslo when the sequence started. The clear step runs even when the boxes are
+        ' empty, so the sequence always ends.
+        If našeptávacíHodnota = ini.ReadInteger("General", "SecClear", 9) Or Not tbUsername.Text = "" And Not tbPassword.Text = "" Then
             niNotify.Visible = True
 
             ' The steps are an ElseIf chain tested for equality. If two of SecUsername,

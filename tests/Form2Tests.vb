@@ -28,7 +28,8 @@ Public Class Form2Tests
                      Directory.CreateDirectory(Data() & "\Backup")
                      File.WriteAllText(složka & "\pass.dll", "[_crt]" & vbCrLf & "Section=no7" & vbCrLf &
                          "[Pošta]" & vbCrLf & "Section=Osobní" & vbCrLf & "Username=jan.novak" & vbCrLf & "Password=Tajne123" & vbCrLf &
-                         "[Banka]" & vbCrLf & "Section=Osobní" & vbCrLf & "Username=petr99" & vbCrLf & "Password=Heslo456" & vbCrLf)
+                         "[Banka]" & vbCrLf & "Section=Osobní" & vbCrLf & "Username=petr99" & vbCrLf & "Password=Heslo456" & vbCrLf &
+                         "[Wifi]" & vbCrLf & "Section=IT" & vbCrLf & "Username=host1" & vbCrLf & "Password=Wifi2024" & vbCrLf)
                      Using zip As New ZipFile
                          zip.Password = "heslo123"
                          zip.Encryption = EncryptionAlgorithm.WinZipAes128
@@ -151,10 +152,13 @@ Public Class Form2Tests
     <Fact>
     Public Sub VýpisObsahujeJménoAHesloKaždéhoZáznamu()
         SeSekcí("Výpis", Sub(okno)
+                             Answer("OK")
                              Invoke(okno, "KryptonButton8_Click")
+                             Assert.Empty(Shown)
                              Dim řádky = okno.rtbBox.Lines
                              Assert.Contains(řádky, Function(r) r.Contains(" > Pošta") AndAlso r.Contains("jan.novak") AndAlso r.EndsWith("Tajne123"))
                              Assert.Contains(řádky, Function(r) r.Contains(" > Banka") AndAlso r.Contains("petr99") AndAlso r.EndsWith("Heslo456"))
+                             Assert.Contains(řádky, Function(r) r.Contains(" > Wifi") AndAlso r.Contains("host1") AndAlso r.EndsWith("Wifi2024"))
                          End Sub)
     End Sub
 

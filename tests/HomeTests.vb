@@ -110,8 +110,12 @@ Public Class HomeTests
     <Fact>
     Public Sub OdemčeníSprávnýmHeslemVypíšeZáznamyŠpatnýmNe()
         OnUi(Sub()
-                 Dim home = NovýHome(Sub(h) SouborHesel(h, Heslo, Záznamy))
+                 Dim home = NovýHome(Sub(h)
+                                         SouborHesel(h, Heslo, Záznamy)
+                                         Directory.Delete(DatováSložka(h) & "\Backup")
+                                     End Sub)
                  Assert.True(home.panHesloVstup.Visible)
+                 Assert.Equal("0", home.lblPočetZáloh.Text)
                  home.tbHesloProVstup.Text = "spatne123"
                  Answer("OK")
                  Invoke(home, "ButtonSpecHeaderGroup4_Click")
@@ -134,6 +138,10 @@ Public Class HomeTests
                  home.lbZáznamy.SelectedItem = " > Banka"
                  Assert.Equal({"Banka", "https://banka.invalid", "petr99", "Heslo456", "Účet"},
                               {home.tbTitle.Text, home.tbUrl.Text, home.tbUsername.Text, home.tbPassword.Text, home.tbComment.Text})
+
+                 home = OdemčenýHome(Heslo, "[Wifi]" & vbCrLf & "Section=IT" & vbCrLf & "Username=host1")
+                 home.lbZáznamy.SelectedItem = "IT"
+                 Assert.Equal("Wifi", home.tbTitle.Text)
              End Sub)
     End Sub
 
@@ -353,6 +361,17 @@ Public Class HomeTests
                  Assert.Equal({"", "jan.novak", "Tajne123", ""}, schránka)
                  Assert.False(home.timNašeptávání.Enabled)
                  Assert.False(home.niNotify.Visible)
+
+                 ' Cancelling an edit blanks the fields while the whisper runs; the clipboard is still cleared at the end.
+                 Upravit(home, "Banka")
+                 Invoke(home, "KryptonButton8_Click")
+                 Answer("Ano")
+                 Invoke(home, "HbtnZrušitUpravy_Click")
+                 For tik = 1 To 20
+                     If home.timNašeptávání.Enabled Then Invoke(home, "timNašeptávání_Tick")
+                 Next
+                 Assert.False(home.timNašeptávání.Enabled)
+                 Assert.Equal("", Clipboard.GetText())
              End Sub)
     End Sub
 
@@ -412,6 +431,12 @@ Public Class HomeTests
                  Assert.Equal({50, 40, 500, 400}, {"LocX", "LocY", "SizX", "SizY"}.Select(Function(k) home.ini.ReadInteger("General", k, 0)).ToArray())
                  Dim zálohy = Directory.GetFiles(DatováSložka(home) & "\Backup")
                  Assert.Equal(File.ReadAllBytes(home.CestaKHeslům), File.ReadAllBytes(zálohy.Single()))
+
+                 ' The close that form2's data path move asks for with Application.Exit removes the records too.
+                 home = OdemčenýHome(Heslo, Záznamy)
+                 home.InternCommand = "Application.Exit"
+                 home.Close()
+                 Assert.False(File.Exists(home.apppath & "pass.dll"))
              End Sub)
     End Sub
 
