@@ -46,7 +46,7 @@ Partial Public Class Home
             Case "2010 Silver" : KryptonPalette1.BasePaletteMode = PaletteMode.Office2010Silver
             Case "2010 Black" : KryptonPalette1.BasePaletteMode = PaletteMode.Office2010Black
             Case "2003 Office" : KryptonPalette1.BasePaletteMode = PaletteMode.ProfessionalSystem
-            Case "SparkleBlue" : KryptonPalette1.BasePaletteMode = PaletteMode.Office2010Black
+            Case "SparkleBlue" : KryptonPalette1.BasePaletteMode = PaletteMode.SparkleBlue
             Case "System" : KryptonPalette1.BasePaletteMode = PaletteMode.Global
         End Select
 
@@ -165,7 +165,8 @@ Partial Public Class Home
                 FileClose(1)
             Catch ex As Exception
                 netverze = "0.01"
-                HbtnAktualNelze.Visible = True
+                FileClose(1)
+                Me.Invoke(Sub() HbtnAktualNelze.Visible = True)
             End Try
         Catch ex As Exception
             ' Any failure before the read, including the download itself, ends with the "0.01"

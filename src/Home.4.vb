@@ -66,6 +66,7 @@ Partial Public Class Home
             Call ZměnaZobrazení(True)
         End If
         cbKategorieFilter.Items.Clear()
+        cbSection.Items.Clear()
         cbKategorieFilter.Items.Add("-bez filtru-")
         Dim tempNazev As String
         Dim oldNazev As String = ""
@@ -76,6 +77,7 @@ Partial Public Class Home
                 If tempNazev.Substring(jtemp, 3) = " > " Then
                     If oldNazev = tempNazev.Substring(0, jtemp) Then
                         lbZáznamy.Items.Add(tempNazev.Substring(jtemp, tempNazev.Length - jtemp))
+                        Exit For
                     Else
                         lbZáznamy.Items.Add(tempNazev.Substring(0, jtemp))
                         lbZáznamy.Items.Add(tempNazev.Substring(jtemp, tempNazev.Length - jtemp))
@@ -154,12 +156,13 @@ Partial Public Class Home
                     inipass.Write(tbTitle.Text, "Comment", tbComment.Text)
                     inipass.Write(tbTitle.Text, "Section", cbSection.Text)
                 End If
-                Dim zip As New ZipFile
-                zip.CompressionLevel = Ionic.Zlib.CompressionLevel.BestSpeed
-                zip.Password = tbPassSave.Text
-                zip.Encryption = EncryptionAlgorithm.WinZipAes128
-                zip.AddFile(My.Application.Info.DirectoryPath & "\pass.dll", "")
-                zip.Save(CestaKHeslům)
+                Using zip As New ZipFile
+                    zip.CompressionLevel = Ionic.Zlib.CompressionLevel.BestSpeed
+                    zip.Password = tbPassSave.Text
+                    zip.Encryption = EncryptionAlgorithm.WinZipAes128
+                    zip.AddFile(My.Application.Info.DirectoryPath & "\pass.dll", "")
+                    zip.Save(CestaKHeslům)
+                End Using
                 tbComment.ReadOnly = True
                 tbUrl.ReadOnly = True
                 tbPassword.ReadOnly = True
@@ -275,12 +278,13 @@ Partial Public Class Home
         End If
         If chláníHesla = True Then
             Try
-                Dim zip As New ZipFile
-                zip.CompressionLevel = Ionic.Zlib.CompressionLevel.BestSpeed
-                zip.Password = tbNewPass.Text
-                zip.Encryption = EncryptionAlgorithm.WinZipAes128
-                zip.AddFile(My.Application.Info.DirectoryPath & "\pass.dll", "")
-                zip.Save(CestaKHeslům)
+                Using zip As New ZipFile
+                    zip.CompressionLevel = Ionic.Zlib.CompressionLevel.BestSpeed
+                    zip.Password = tbNewPass.Text
+                    zip.Encryption = EncryptionAlgorithm.WinZipAes128
+                    zip.AddFile(My.Application.Info.DirectoryPath & "\pass.dll", "")
+                    zip.Save(CestaKHeslům)
+                End Using
                 KryptonMessageBox.Show("Hlavní heslo změněno", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 tbHesloProVstup.Text = tbNewPass.Text
                 ButtonSpecHeaderGroup4_Click(Nothing, Nothing)

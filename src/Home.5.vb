@@ -209,16 +209,17 @@ Partial Public Class Home
             If cestaMOK = True Then
                 Try
 
-                    Dim zipFile As ZipFile = New ZipFile
+                    Using zipFile As ZipFile = New ZipFile
 
-                    ' DotNetZip applies Password and Encryption to entries added after they are
-                    ' set, so both must come before AddFile.
-                    zipFile.CompressionLevel = Ionic.Zlib.CompressionLevel.BestSpeed
-                    zipFile.Password = tbNewPassFile.Text
-                    zipFile.Encryption = EncryptionAlgorithm.WinZipAes128
-                    ' An empty directory path puts the file at the archive root.
-                    zipFile.AddFile(My.Application.Info.DirectoryPath & "\pass.dll", "")
-                    zipFile.Save(CestaKHeslům)
+                        ' DotNetZip applies Password and Encryption to entries added after they are
+                        ' set, so both must come before AddFile.
+                        zipFile.CompressionLevel = Ionic.Zlib.CompressionLevel.BestSpeed
+                        zipFile.Password = tbNewPassFile.Text
+                        zipFile.Encryption = EncryptionAlgorithm.WinZipAes128
+                        ' An empty directory path puts the file at the archive root.
+                        zipFile.AddFile(My.Application.Info.DirectoryPath & "\pass.dll", "")
+                        zipFile.Save(CestaKHeslům)
+                    End Using
 
                     ' The new password is copied into the unlock and save boxes so the user is not
                     ' asked for it again. ZměnaZobrazení(True) then sees a non-empty

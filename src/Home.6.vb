@@ -26,11 +26,10 @@ Partial Public Class Home
             For I = 0 To lbTempZáznamy.Items.Count - 1
 
                 Try
-                    ' Entries are "category > record" strings matched by prefix. An entry shorter
-                    ' than the filter text makes Substring throw, and the empty Catch skips it. If
-                    ' SelectedItem is Nothing because the typed text is not in the list, every
-                    ' entry throws and the view stays empty.
-                    If lbTempZáznamy.Items(I).ToString.Substring(0, cbKategorieFilter.SelectedItem.ToString.Length) = cbKategorieFilter.SelectedItem.ToString Then
+                    ' Entries are "category > record" strings matched by the category and its
+                    ' separator. If SelectedItem is Nothing because the typed text is not in the
+                    ' list, every entry throws, the empty Catch skips it and the view stays empty.
+                    If lbTempZáznamy.Items(I).ToString.StartsWith(cbKategorieFilter.SelectedItem.ToString & " > ") Then
                         lbTempKategorie.Items.Add(lbTempZáznamy.Items(I))
                     End If
                 Catch ex As Exception
@@ -57,7 +56,7 @@ Partial Public Class Home
                     If sTemp.Substring(I6, 3) = " > " Then
                         If sLastList = sTemp.Substring(0, I6) Then
                             lbZáznamy.Items.Add(sTemp.Substring(I6, sTemp.Length - I6))
-
+                            Exit For
                         Else
                             lbZáznamy.Items.Add(sTemp.Substring(0, I6))
                             lbZáznamy.Items.Add(sTemp.Substring(I6, sTemp.Length - I6))
@@ -109,7 +108,7 @@ Partial Public Class Home
                     If sTemp.Substring(I6, 3) = " > " Then
                         If sLastList = sTemp.Substring(0, I6) Then
                             lbZáznamy.Items.Add(sTemp.Substring(I6, sTemp.Length - I6))
-
+                            Exit For
                         Else
                             lbZáznamy.Items.Add(sTemp.Substring(0, I6))
                             lbZáznamy.Items.Add(sTemp.Substring(I6, sTemp.Length - I6))

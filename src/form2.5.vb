@@ -29,8 +29,11 @@ Partial Public Class form2
     Private Sub cdomObrázky_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cdomObrázky.TextChanged
         Try
             ' apppath has "icons\" appended directly, so it must end with a backslash. A missing
-            ' or unreadable file is ignored and the previous preview stays.
+            ' or unreadable file is ignored and the previous preview stays; a replaced one is
+            ' disposed, which releases its file.
+            Dim předchozí As Image = pbtest.Image
             pbtest.Image = Image.FromFile(apppath & "icons\" & cdomObrázky.Text)
+            If předchozí IsNot Nothing Then předchozí.Dispose()
         Catch ex As Exception
 
         End Try
