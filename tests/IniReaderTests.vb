@@ -12,7 +12,7 @@ Public Class IniReaderTests
 
     <Fact>
     Public Sub ZáznamZapsanýJednímČtenářemPřečteDruhý()
-        ' As Home.4.vb does on a fresh pass.dll: the first Write creates the file.
+        ' As Home.Records.vb does on a fresh pass.dll: the first Write creates the file.
         Dim zápis As New IniReader(soubor)
         zápis.Write("_crt", "Section", "no7")
         zápis.Write("Rychlý výběr", "001", "Banka")
