@@ -18,11 +18,11 @@ Partial Public Class Home
 
     End Sub
 
-    Private Sub Form1_Deactivate(sender As Object, e As EventArgs)
+    Private Sub Home_Deactivate(sender As Object, e As EventArgs)
 
     End Sub
 
-    Private Sub Form1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Home_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         ' "Close" skips all closing work; "Application.Exit" skips the ini writes and the backup,
         ' but still removes the unlocked records.

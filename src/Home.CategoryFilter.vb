@@ -169,22 +169,22 @@ Partial Public Class Home
     ''' <summary>
     ''' Setting Text raises TextChanged, which checks this button and refilters the list.
     ''' </summary>
-    Private Sub KryptonCheckButton1_Click(sender As Object, e As EventArgs) Handles chbRV01.Click
+    Private Sub chbRV01_Click(sender As Object, e As EventArgs) Handles chbRV01.Click
         cbKategorieFilter.Text = ini.ReadString("Rychlý výběr", "001", "N/A")
     End Sub
-    Private Sub KryptonCheckButton2_Click(sender As Object, e As EventArgs) Handles chbRV02.Click
+    Private Sub chbRV02_Click(sender As Object, e As EventArgs) Handles chbRV02.Click
         cbKategorieFilter.Text = ini.ReadString("Rychlý výběr", "002", "N/A")
     End Sub
-    Private Sub KryptonCheckButton3_Click(sender As Object, e As EventArgs) Handles chbRV03.Click
+    Private Sub chbRV03_Click(sender As Object, e As EventArgs) Handles chbRV03.Click
         cbKategorieFilter.Text = ini.ReadString("Rychlý výběr", "003", "N/A")
     End Sub
-    Private Sub KryptonCheckButton4_Click(sender As Object, e As EventArgs) Handles chbRV04.Click
+    Private Sub chbRV04_Click(sender As Object, e As EventArgs) Handles chbRV04.Click
         cbKategorieFilter.Text = ini.ReadString("Rychlý výběr", "004", "N/A")
     End Sub
-    Private Sub KryptonCheckButton5_Click(sender As Object, e As EventArgs) Handles chbRV05.Click
+    Private Sub chbRV05_Click(sender As Object, e As EventArgs) Handles chbRV05.Click
         cbKategorieFilter.Text = ini.ReadString("Rychlý výběr", "005", "N/A")
     End Sub
-    Private Sub KryptonCheckButton6_Click(sender As Object, e As EventArgs) Handles chbRV06.Click
+    Private Sub chbRV06_Click(sender As Object, e As EventArgs) Handles chbRV06.Click
         cbKategorieFilter.Text = "-bez filtru-"
     End Sub
     ''' <summary>

@@ -36,7 +36,7 @@ Partial Public Class Home
                     ' time.
                     If InternCommand = "noItems" Then
                         tbHesloProVstup.Text = tbNewPassFile.Text
-                        ButtonSpecHeaderGroup4_Click(Nothing, Nothing)
+                        hbtnPassIncoming_Click(Nothing, Nothing)
                     End If
 
                     InternCommand = ""
@@ -171,7 +171,7 @@ Partial Public Class Home
 
     Private Sub tbHesloProVstup_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles tbHesloProVstup.KeyDown
         If e.KeyCode = 13 Then
-            ButtonSpecHeaderGroup4_Click(Nothing, Nothing)
+            hbtnPassIncoming_Click(Nothing, Nothing)
         End If
     End Sub
 
@@ -242,7 +242,7 @@ Partial Public Class Home
         End If
     End Sub
 
-    Private Sub KryptonHeaderGroup1_VisibleChanged(sender As Object, e As System.EventArgs) Handles panVytvořeníHesla.VisibleChanged
+    Private Sub panVytvořeníHesla_VisibleChanged(sender As Object, e As System.EventArgs) Handles panVytvořeníHesla.VisibleChanged
         panVytvořeníHesla.Location = New Point((Me.Width - panVytvořeníHesla.Width) / 2, (Me.Height - panVytvořeníHesla.Height) / 2.5)
         tbNewPassFile.Focus()
     End Sub
@@ -500,7 +500,7 @@ Partial Public Class Home
         End If
     End Sub
 
-    Private Sub KryptonButton7_Click_1(sender As Object, e As EventArgs) Handles KryptonButton7.Click
+    Private Sub KryptonButton7_Click(sender As Object, e As EventArgs) Handles KryptonButton7.Click
         Me.Close()
     End Sub
 

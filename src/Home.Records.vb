@@ -9,7 +9,7 @@ Imports Ionic.Zip
 Partial Public Class Home
     Inherits KryptonForm
 
-    Private Sub ButtonSpecHeaderGroup4_Click(sender As Object, e As EventArgs) Handles hbtnPassIncoming.Click
+    Private Sub hbtnPassIncoming_Click(sender As Object, e As EventArgs) Handles hbtnPassIncoming.Click
         Try
             My.Computer.FileSystem.CreateDirectory(My.Application.Info.DirectoryPath & "\" & My.User.Name)
         Catch ex As Exception
@@ -176,7 +176,7 @@ Partial Public Class Home
                 cbSection.Items.Clear()
                 hbtnUložit.Visible = False
                 HbtnZrušitUpravy.Visible = False
-                ButtonSpecHeaderGroup4_Click(Nothing, Nothing)
+                hbtnPassIncoming_Click(Nothing, Nothing)
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
@@ -287,7 +287,7 @@ Partial Public Class Home
                 End Using
                 KryptonMessageBox.Show("Hlavní heslo změněno", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 tbHesloProVstup.Text = tbNewPass.Text
-                ButtonSpecHeaderGroup4_Click(Nothing, Nothing)
+                hbtnPassIncoming_Click(Nothing, Nothing)
                 tbOldPass.Text = ""
                 tbNewPass.Text = ""
                 tbNewPass2.Text = ""
@@ -331,7 +331,7 @@ Partial Public Class Home
         End Try
     End Sub
 
-    Private Sub KryptonButton7_Click(sender As Object, e As EventArgs) Handles btnKopírovatGenerovat.Click
+    Private Sub btnKopírovatGenerovat_Click(sender As Object, e As EventArgs) Handles btnKopírovatGenerovat.Click
         If btnKopírovatGenerovat.Text = "Kopírovat" Then
             Try
                 If tbPassword.Text = "" Then

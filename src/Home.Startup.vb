@@ -12,7 +12,7 @@ Partial Public Class Home
     Friend WithEvents raldaTroMenuPanel As ComponentFactory.Krypton.Toolkit.KryptonGroup
     Private WithEvents raldaTroMenuButton As Global.ComponentFactory.Krypton.Toolkit.ButtonSpecAny
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Home_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'umístnění
         Me.Location = New Point(ini.ReadInteger("General", "LocX", 150), ini.ReadInteger("General", "LocY", 150))
         'pojistka proti neviditelnosti okna..
@@ -86,7 +86,7 @@ Partial Public Class Home
         LoadIconsRychléhoVýběru()
     End Sub
 
-    Private Sub Form1_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub Home_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         'vyváření měsíční složky
         Try
             ' Creating and deleting a folder in the program directory tests write access there. If

@@ -39,7 +39,7 @@ Partial Public Class form2
         End Try
     End Sub
 
-    Private Sub ButtonSpecHeaderGroup7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hBtnUmístěníUložit.Click
+    Private Sub hBtnUmístěníUložit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hBtnUmístěníUložit.Click
         ' Moving is refused while Home.HbtnNeaktivováno is visible; nothing is checked or changed
         ' in that case.
         If Home.HbtnNeaktivováno.Visible Then

@@ -257,7 +257,7 @@ Partial Public Class form2
         End Try
     End Sub
 
-    Private Sub KryptonCheckButton1_Click(sender As Object, e As EventArgs) Handles chbRV01.Click
+    Private Sub chbRV01_Click(sender As Object, e As EventArgs) Handles chbRV01.Click
         ' Keys "001" to "005" hold a category name and keys with an "i" suffix hold an icon file
         ' name. When no category is saved, "-není zadáno-" is shown.
         cbKategorieFilter.Text = ini.ReadString("Rychlý výběr", "001", "-není zadáno-")
@@ -266,35 +266,35 @@ Partial Public Class form2
         cbKategorieFilter.Enabled = True
     End Sub
 
-    Private Sub KryptonCheckButton2_Click(sender As Object, e As EventArgs) Handles chbRV02.Click
+    Private Sub chbRV02_Click(sender As Object, e As EventArgs) Handles chbRV02.Click
         cbKategorieFilter.Text = ini.ReadString("Rychlý výběr", "002", "-není zadáno-")
         cdomObrázky.Text = ini.ReadString("Rychlý výběr", "002i", Nothing)
         RychlýVýběr = "002"
         cbKategorieFilter.Enabled = True
     End Sub
 
-    Private Sub KryptonCheckButton3_Click(sender As Object, e As EventArgs) Handles chbRV03.Click
+    Private Sub chbRV03_Click(sender As Object, e As EventArgs) Handles chbRV03.Click
         cbKategorieFilter.Text = ini.ReadString("Rychlý výběr", "003", "-není zadáno-")
         cdomObrázky.Text = ini.ReadString("Rychlý výběr", "003i", Nothing)
         RychlýVýběr = "003"
         cbKategorieFilter.Enabled = True
     End Sub
 
-    Private Sub KryptonCheckButton4_Click(sender As Object, e As EventArgs) Handles chbRV04.Click
+    Private Sub chbRV04_Click(sender As Object, e As EventArgs) Handles chbRV04.Click
         cbKategorieFilter.Text = ini.ReadString("Rychlý výběr", "004", "-není zadáno-")
         cdomObrázky.Text = ini.ReadString("Rychlý výběr", "004i", Nothing)
         RychlýVýběr = "004"
         cbKategorieFilter.Enabled = True
     End Sub
 
-    Private Sub KryptonCheckButton5_Click(sender As Object, e As EventArgs) Handles chbRV05.Click
+    Private Sub chbRV05_Click(sender As Object, e As EventArgs) Handles chbRV05.Click
         cbKategorieFilter.Text = ini.ReadString("Rychlý výběr", "005", "-není zadáno-")
         cdomObrázky.Text = ini.ReadString("Rychlý výběr", "005i", Nothing)
         RychlýVýběr = "005"
         cbKategorieFilter.Enabled = True
     End Sub
 
-    Private Sub KryptonCheckButton6_Click(sender As Object, e As EventArgs) Handles chbRV06.Click
+    Private Sub chbRV06_Click(sender As Object, e As EventArgs) Handles chbRV06.Click
         ' The sixth quick pick has no category of its own. It always means no filter and keeps
         ' only an icon, so the filter box is disabled.
         cbKategorieFilter.Text = "-bez filtru-"

@@ -24,7 +24,7 @@ Partial Public Class form2
     End Sub
 
 
-    Private Sub ProgramForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Výchozí nastavení zobrazení tlačítek
         PozavíráníHeaderů()
         ' The data path is stored per user. It defaults to the application folder plus the user
@@ -174,7 +174,7 @@ Partial Public Class form2
             FlowLayoutPanel1.AutoScroll = False
         End If
     End Sub
-    Private Sub ButtonSpecHeaderGroup1_Click(sender As Object, e As EventArgs) Handles hbtnSlot1.Click
+    Private Sub hbtnSlot1_Click(sender As Object, e As EventArgs) Handles hbtnSlot1.Click
         ' RibbonExpand means collapsed, so a click expands the group and flips the flag.
         If hbtnSlot1.Type = PaletteButtonSpecStyle.RibbonExpand Then
             bgSlot1.Size = bgSlot1.MaximumSize
@@ -185,7 +185,7 @@ Partial Public Class form2
         End If
         AutoScrollBar()
     End Sub
-    Private Sub ButtonSpecHeaderGroup2_Click(sender As Object, e As EventArgs) Handles hbtnSlot2.Click
+    Private Sub hbtnSlot2_Click(sender As Object, e As EventArgs) Handles hbtnSlot2.Click
         If hbtnSlot2.Type = PaletteButtonSpecStyle.RibbonExpand Then
             bgSlot2.Size = bgSlot2.MaximumSize
             hbtnSlot2.Type = PaletteButtonSpecStyle.RibbonMinimize
@@ -195,7 +195,7 @@ Partial Public Class form2
         End If
         AutoScrollBar()
     End Sub
-    Private Sub ButtonSpecHeaderGroup5_Click(sender As Object, e As EventArgs) Handles hbtnSlot3.Click
+    Private Sub hbtnSlot3_Click(sender As Object, e As EventArgs) Handles hbtnSlot3.Click
         If hbtnSlot3.Type = PaletteButtonSpecStyle.RibbonExpand Then
             bgSlot3.Size = bgSlot3.MaximumSize
             hbtnSlot3.Type = PaletteButtonSpecStyle.RibbonMinimize
@@ -205,7 +205,7 @@ Partial Public Class form2
         End If
         AutoScrollBar()
     End Sub
-    Private Sub bgbtnText_Click(sender As Object, e As EventArgs) Handles hbtnSlot5.Click
+    Private Sub hbtnSlot5_Click(sender As Object, e As EventArgs) Handles hbtnSlot5.Click
         If hbtnSlot5.Type = PaletteButtonSpecStyle.RibbonExpand Then
             bgSlot5.Size = bgSlot4.MaximumSize
             hbtnSlot5.Type = PaletteButtonSpecStyle.RibbonMinimize
@@ -215,7 +215,7 @@ Partial Public Class form2
         End If
         AutoScrollBar()
     End Sub
-    Private Sub bgbtnNastavení_Click(sender As Object, e As EventArgs) Handles hbtnSlot4.Click
+    Private Sub hbtnSlot4_Click(sender As Object, e As EventArgs) Handles hbtnSlot4.Click
         If hbtnSlot4.Type = PaletteButtonSpecStyle.RibbonExpand Then
             bgSlot4.Size = bgSlot4.MaximumSize
             hbtnSlot4.Type = PaletteButtonSpecStyle.RibbonMinimize
@@ -227,7 +227,7 @@ Partial Public Class form2
     End Sub
 
 #Region "Nastavení editorů"
-    Private Sub chbOnTop_CheckedChanged(sender As Object, e As EventArgs) Handles chbMaskovatNašeptávání.CheckedChanged
+    Private Sub chbMaskovatNašeptávání_CheckedChanged(sender As Object, e As EventArgs) Handles chbMaskovatNašeptávání.CheckedChanged
         ' Ignores changes made while settings are loaded, so only user edits reveal the save
         ' button.
         If loadFinish = False Then Exit Sub
@@ -260,7 +260,7 @@ Partial Public Class form2
         lblPbClose.Text = pbExit.Value
     End Sub
 
-    Private Sub ButtonSpecHeaderGroup5_Click_1(sender As Object, e As EventArgs) Handles hbtnUložitNašept.Click
+    Private Sub hbtnUložitNašept_Click(sender As Object, e As EventArgs) Handles hbtnUložitNašept.Click
         hbtnUložitNašept.Visible = False
         'Zápis nastavení
         ini.Write("General", "SecUsername", pbJméno.Value)

@@ -37,7 +37,7 @@ Public Class Form2Tests
                          zip.Save(Data() & "\passfile.gpc")
                      End Using
                      home.tbHesloProVstup.Text = "heslo123"
-                     Invoke(home, "ButtonSpecHeaderGroup4_Click")
+                     Invoke(home, "hbtnPassIncoming_Click")
 
                      home.InternCommand = sekce
                      Dim okno = Aplikace.Forms.form2
@@ -67,7 +67,7 @@ Public Class Form2Tests
                                    okno.pbHeslo.Value = 8
                                    okno.pbExit.Value = 12
                                    okno.chbMaskovatNašeptávání.Checked = True
-                                   Invoke(okno, "ButtonSpecHeaderGroup5_Click_1")
+                                   Invoke(okno, "hbtnUložitNašept_Click")
 
                                    Assert.Equal("Časy pro našeptávání: 4; 8; 12", Aplikace.Forms.Home.lblNašeptČasy.Text)
                                    Assert.Equal("Maskování přihlašovacích údajů zapnuto", Aplikace.Forms.Home.lblNašepMasko.Text)
@@ -141,7 +141,7 @@ Public Class Form2Tests
     <Fact>
     Public Sub PrůvodceSilouPopíšeÚroveň()
         SeSekcí("PassGen", Sub(okno)
-                               Invoke(okno, "bgbtnText_Click")
+                               Invoke(okno, "hbtnSlot5_Click")
                                Dim slot5 = CType(okno.GetType().GetProperty("bgSlot5", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(okno), Control)
                                Assert.Equal(slot5.MaximumSize, slot5.Size)
                                okno.KryptonTrackBar1.Value = 9
@@ -168,7 +168,7 @@ Public Class Form2Tests
         Directory.CreateDirectory(Path.Combine(složka, "icons"))
         bmp.Save(Path.Combine(složka, "icons", "banka.png"), Drawing.Imaging.ImageFormat.Png)
         SeSekcí("Ikony", Sub(okno)
-                             Invoke(okno, "KryptonCheckButton2_Click")
+                             Invoke(okno, "chbRV02_Click")
                              okno.cbKategorieFilter.SelectedItem = "Osobní"
                              okno.cdomObrázky.SelectedItem = "banka.png"
                              Answer("OK")
@@ -188,7 +188,7 @@ Public Class Form2Tests
                                 okno.KryptonRadioButton2.Checked = True
                                 okno.tbNewPath.Text = nová
                                 Answer("OK")
-                                Invoke(okno, "ButtonSpecHeaderGroup7_Click")
+                                Invoke(okno, "hBtnUmístěníUložit_Click")
                                 Assert.True(File.Exists(nová & "\passfile.gpc"))
                                 Assert.False(File.Exists(Data() & "\passfile.gpc"))
                                 Assert.Equal(nová, Ini.ReadString("DataPath", Aplikace.User.Name, ""))

@@ -118,7 +118,7 @@ Public Class HomeTests
                  Assert.Equal("0", home.lblPočetZáloh.Text)
                  home.tbHesloProVstup.Text = "spatne123"
                  Answer("OK")
-                 Invoke(home, "ButtonSpecHeaderGroup4_Click")
+                 Invoke(home, "hbtnPassIncoming_Click")
                  Assert.Contains("Chybné heslo", Shown.Single())
                  Assert.False(home.panSeznamZáznamů.Visible)
 
@@ -328,12 +328,12 @@ Public Class HomeTests
                  home.lbZáznamy.SelectedItem = " > Banka"
                  Invoke(home, "KryptonButton6_Click")
                  Assert.Equal("petr99", Clipboard.GetText())
-                 Invoke(home, "KryptonButton7_Click")
+                 Invoke(home, "btnKopírovatGenerovat_Click")
                  Assert.Equal("Heslo456", Clipboard.GetText())
 
                  Upravit(home, "Banka")
                  Answer("×")
-                 Invoke(home, "KryptonButton7_Click")
+                 Invoke(home, "btnKopírovatGenerovat_Click")
                  Dim generátor = CType(GetType(form2).GetProperty("bgSlot4", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Aplikace.Forms.form2), Control)
                  Assert.Equal(generátor.MaximumSize, generátor.Size)
                  Assert.Equal("Heslo456", Clipboard.GetText())
@@ -382,10 +382,10 @@ Public Class HomeTests
                  home.cbKategorieFilter.SelectedItem = "Osobní"
                  Assert.Equal({"Osobní", " > Banka", " > Pošta"}, Seznam(home))
                  home.ini.Write("Rychlý výběr", "001", "Práce")
-                 Invoke(home, "KryptonCheckButton1_Click")
+                 Invoke(home, "chbRV01_Click")
                  Assert.Equal({"Práce", " > Git"}, Seznam(home))
                  Assert.True(home.chbRV01.Checked)
-                 Invoke(home, "KryptonCheckButton6_Click")
+                 Invoke(home, "chbRV06_Click")
                  Assert.Equal({"Osobní", " > Banka", " > Pošta", "Práce", " > Git"}, Seznam(home))
                  Assert.True(home.chbRV06.Checked)
              End Sub)
@@ -507,7 +507,7 @@ Public Class HomeTests
                                          Next
                                      End Sub)
                  home.tbHesloProVstup.Text = Heslo
-                 Invoke(home, "ButtonSpecHeaderGroup4_Click")
+                 Invoke(home, "hbtnPassIncoming_Click")
                  Assert.Equal("51", home.lblPočetZáloh.Text)
                  Assert.Equal(Drawing.Color.Red, home.lblPočetZáloh.StateCommon.ShortText.Color1)
                  Assert.True(home.btnOdstraňteZálohy.Visible)

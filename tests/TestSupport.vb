@@ -153,7 +153,7 @@ Public Module TestSupport
     Public Function OdemčenýHome(heslo As String, záznamy As String) As Home
         Dim home = NovýHome(Sub(h) SouborHesel(h, heslo, záznamy))
         home.tbHesloProVstup.Text = heslo
-        Invoke(home, "ButtonSpecHeaderGroup4_Click")
+        Invoke(home, "hbtnPassIncoming_Click")
         Return home
     End Function
 
