@@ -1075,12 +1075,10 @@ Partial Class Home
     Friend WithEvents KryptonManager1 As ComponentFactory.Krypton.Toolkit.KryptonManager
     Friend WithEvents KryptonPalette1 As ComponentFactory.Krypton.Toolkit.KryptonPalette
     Friend WithEvents KryptonContextMenuItems1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
-    Friend WithEvents myGoldMenuPanel As ComponentFactory.Krypton.Toolkit.KryptonGroup
     Friend WithEvents KryptonButton1 As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents bgwAktualizaceAktivac As System.ComponentModel.BackgroundWorker
     Friend WithEvents HbtnAktualNelze As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
     Friend WithEvents HbtnAktualizace As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
-    Private WithEvents myGoldMenuButton As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
     Friend WithEvents niNotify As System.Windows.Forms.NotifyIcon
     Friend WithEvents HbtnNeaktivováno As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
     Friend WithEvents timNeaktivováno As System.Windows.Forms.Timer

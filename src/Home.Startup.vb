@@ -9,8 +9,8 @@ Imports System.ComponentModel
 Partial Public Class Home
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-    Friend WithEvents raldaTroMenuPanel As ComponentFactory.Krypton.Toolkit.KryptonGroup
-    Private WithEvents raldaTroMenuButton As Global.ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+    Friend WithEvents myGoldMenuPanel As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Private WithEvents myGoldMenuButton As Global.ComponentFactory.Krypton.Toolkit.ButtonSpecAny
 
     Private Sub Home_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'umístnění
