@@ -150,47 +150,46 @@ Partial Public Class Home
     End Sub
 
     Private Sub tbOldPass_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles tbOldPass.KeyDown
-        ' Key code 13 is Enter. Enter moves from the old password to the new one, then to the
-        ' confirmation, and then submits.
-        If e.KeyCode = 13 Then
+        ' Enter moves from the old password to the new one, then to the confirmation, and then
+        ' submits.
+        If e.KeyCode = Keys.Enter Then
             tbNewPass.Focus()
         End If
     End Sub
 
     Private Sub tbNewPass_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles tbNewPass.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             tbNewPass2.Focus()
         End If
     End Sub
 
     Private Sub tbNewPass2_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles tbNewPass2.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             ButtonSpecHeaderGroup6_Click(Nothing, Nothing)
         End If
     End Sub
 
     Private Sub tbHesloProVstup_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles tbHesloProVstup.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             hbtnPassIncoming_Click(Nothing, Nothing)
         End If
     End Sub
 
     Private Sub tbPassSave_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles tbPassSave.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             ButtonSpecHeaderGroup8_Click(Nothing, Nothing)
 
         End If
     End Sub
 
     Private Sub tbPassOdemknutí_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles tbPassOdemknutí.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             ButtonSpecHeaderGroup9_Click(Nothing, Nothing)
         End If
     End Sub
 
 
     Private Sub hbtnNovéHeslo_Click(sender As Object, e As System.EventArgs) Handles hbtnNovéHeslo.Click
-        Dim Cesta As String = Me.CestaKHeslům
         Dim cestaMOK As Boolean = True
 
 
@@ -248,13 +247,13 @@ Partial Public Class Home
     End Sub
 
     Private Sub tbNewPassFile_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles tbNewPassFile.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             tbNewPass2File.Focus()
         End If
     End Sub
 
     Private Sub tbNewPass2File_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles tbNewPass2File.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             hbtnNovéHeslo_Click(Nothing, Nothing)
         End If
     End Sub
@@ -429,7 +428,7 @@ Partial Public Class Home
             ' A name is refused if it matches an entry as listed or with the " > " prefix. This
             ' covers both records and categories.
             If Nazev = lbZáznamy.Items.Item(i) Or " > " & Nazev = lbZáznamy.Items.Item(i) Then
-                KryptonMessageBox.Show("Záznam nebo kategorie s tímto názvem již existuje." & Chr(13) & Chr(10) & "Ve vytváření záznamu nelze dále pokračovat", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                KryptonMessageBox.Show("Záznam nebo kategorie s tímto názvem již existuje." & vbCrLf & "Ve vytváření záznamu nelze dále pokračovat", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
         Next

@@ -15,9 +15,7 @@ Partial Public Class Home
         Catch ex As Exception
 
         End Try
-        Dim fileName As String = CestaKHeslům
-        Dim extractDir As String = My.Application.Info.DirectoryPath
-        Using zip1 As ZipFile = ZipFile.Read(fileName)
+        Using zip1 As ZipFile = ZipFile.Read(CestaKHeslům)
             If tbHesloProVstup.Text <> "" Then
                 zip1.Password = tbHesloProVstup.Text
             Else
@@ -104,7 +102,6 @@ Partial Public Class Home
     Private Sub lbZáznamy_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lbZáznamy.SelectedIndexChanged
         Try
             Dim item As String
-            item = ""
             item = lbZáznamy.Items.Item(lbZáznamy.SelectedIndex)
 
             If Not item.StartsWith(" > ") Then
@@ -123,10 +120,9 @@ Partial Public Class Home
 
     Private Sub ButtonSpecHeaderGroup8_Click(sender As Object, e As EventArgs) Handles ButtonSpecHeaderGroup8.Click
 
-        Dim fileName As String = CestaKHeslům
         Dim chláníHesla As Boolean
         chláníHesla = True
-        Using zip1 As ZipFile = ZipFile.Read(fileName)
+        Using zip1 As ZipFile = ZipFile.Read(CestaKHeslům)
             zip1.Password = tbPassSave.Text
             Dim entry As ZipEntry
             For Each entry In zip1
@@ -244,8 +240,7 @@ Partial Public Class Home
         Dim chláníHesla As Boolean
         chláníHesla = True
 
-        Dim fileName As String = CestaKHeslům
-        Using zip1 As ZipFile = ZipFile.Read(fileName)
+        Using zip1 As ZipFile = ZipFile.Read(CestaKHeslům)
             zip1.Password = tbOldPass.Text
             Dim entry As ZipEntry
             For Each entry In zip1
@@ -373,8 +368,7 @@ Partial Public Class Home
 
         Dim chláníHesla As Boolean
         chláníHesla = True
-        Dim fileName As String = CestaKHeslům
-        Using zip1 As ZipFile = ZipFile.Read(fileName)
+        Using zip1 As ZipFile = ZipFile.Read(CestaKHeslům)
             zip1.Password = tbPassOdemknutí.Text
             Dim entry As ZipEntry
             For Each entry In zip1

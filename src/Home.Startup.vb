@@ -34,7 +34,7 @@ Partial Public Class Home
         'grafické efekty
         setGraphicsEffects = ini.ReadBoolean("General", "GrEff", False)
         'režim obrazovky
-        If ini.ReadBoolean("General", "SCRmode", False) = True Then HbtnChráněnýRežim.Checked = CheckState.Checked
+        If ini.ReadBoolean("General", "SCRmode", False) = True Then HbtnChráněnýRežim.Checked = ButtonCheckState.Checked
         'Skin
         Dim IniSkins As String = ini.ReadString("General", "GrStyle", "2010 Blue")
         ' Names not listed here leave the palette unchanged.
@@ -276,7 +276,7 @@ Partial Public Class Home
     End Sub
 
     Private Sub HbtnAktualNelze_Click(sender As Object, e As EventArgs) Handles HbtnAktualNelze.Click
-        If KryptonMessageBox.Show("Nepodařilo se zkontrolovat aktualizaci." & Chr(13) & Chr(10) &
+        If KryptonMessageBox.Show("Nepodařilo se zkontrolovat aktualizaci." & vbCrLf &
                     "Chcete přejít na web a ověřit aktuálnost tohoto programu?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             Try
                 System.Diagnostics.Process.Start("http:\\vendor.example")

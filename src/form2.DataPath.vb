@@ -51,7 +51,6 @@ Partial Public Class form2
             tbNewPath.Text = My.Application.Info.DirectoryPath & "\" & My.User.Name
         End If
 
-        Dim aktual As String = ini.ReadString("DataPath", My.User.Name, My.Application.Info.DirectoryPath & "\" & My.User.Name) 'Aktuální umístění
         Dim newpath As String = tbNewPath.Text 'Nové umístění
 
         Dim staus As String

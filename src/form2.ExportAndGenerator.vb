@@ -233,12 +233,12 @@ Partial Public Class form2
     Private Sub hbtnSlot6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles hbtnSlot6.Click
         ' The button's own type doubles as the expanded or collapsed state: RibbonExpand means the
         ' group is currently collapsed. Size and icon must change together or the state inverts.
-        If CType(hbtnSlot6, ComponentFactory.Krypton.Toolkit.ButtonSpecAny).Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.RibbonExpand Then
+        If hbtnSlot6.Type = PaletteButtonSpecStyle.RibbonExpand Then
             bgSlot6.Size = bgSlot6.MaximumSize
-            CType(hbtnSlot6, ComponentFactory.Krypton.Toolkit.ButtonSpecAny).Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.RibbonMinimize
+            hbtnSlot6.Type = PaletteButtonSpecStyle.RibbonMinimize
         Else
             bgSlot6.Size = bgSlot6.MinimumSize
-            CType(hbtnSlot6, ComponentFactory.Krypton.Toolkit.ButtonSpecAny).Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.RibbonExpand
+            hbtnSlot6.Type = PaletteButtonSpecStyle.RibbonExpand
         End If
         ' The group's height changed, so the scrollbar is recalculated afterwards.
         AutoScrollBar()

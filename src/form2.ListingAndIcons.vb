@@ -320,8 +320,7 @@ Partial Public Class form2
 
     Private Sub KryptonButton10_Click(sender As Object, e As EventArgs) Handles KryptonButton10.Click
         If My.Computer.Clipboard.ContainsImage Then
-            Dim nnimg As System.Drawing.Image = My.Computer.Clipboard.GetImage
-            pbtest.Image = nnimg
+            pbtest.Image = My.Computer.Clipboard.GetImage
             Try
                 ' The file name is the minute followed by the millisecond. For example, minute 7
                 ' and 45 ms gives "745.png".
@@ -399,10 +398,10 @@ Partial Public Class form2
             ' The extension is the last four characters of the chosen path. For example, ".png"
             ' stays ".png", while "photo.jpeg" yields "jpeg" without a dot. CopyFile does not
             ' overwrite an existing file by default.
-            My.Computer.FileSystem.CopyFile(OpenFileDialog2.FileName, apppath + "icons\" + filename + OpenFileDialog2.FileName.ToString.Substring(OpenFileDialog2.FileName.Length - 4, 4))
+            My.Computer.FileSystem.CopyFile(OpenFileDialog2.FileName, apppath + "icons\" + filename + OpenFileDialog2.FileName.Substring(OpenFileDialog2.FileName.Length - 4, 4))
             LoadIcons()
             ' This selects the newly copied file so it can be assigned without searching the list.
-            cdomObrázky.Text = filename + OpenFileDialog2.FileName.ToString.Substring(OpenFileDialog2.FileName.Length - 4, 4)
+            cdomObrázky.Text = filename + OpenFileDialog2.FileName.Substring(OpenFileDialog2.FileName.Length - 4, 4)
             Try
                 ' If the file cannot be loaded as an image, the preview keeps its previous
                 ' picture.
