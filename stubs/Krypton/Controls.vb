@@ -124,11 +124,11 @@ Namespace ComponentFactory.Krypton.Toolkit
             AutoCheck = False
             AutoSize = True
             Margin = New Padding(1)
-            AddHandler spec.Changed, Sub() Refresh2()
-            Refresh2()
+            AddHandler spec.Changed, Sub() ShowSpec()
+            ShowSpec()
         End Sub
 
-        Private Sub Refresh2()
+        Private Sub ShowSpec()
             Text = If(spec.Text <> "", spec.Text, If(spec.Type = PaletteButtonSpecStyle.RibbonExpand, "▼", If(spec.Type = PaletteButtonSpecStyle.RibbonMinimize, "▲", "•")))
             Visible = spec.Visible
             Enabled = spec.Enabled
